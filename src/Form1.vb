@@ -1,8 +1,7 @@
 Partial Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-
-
+        ForEachSubPath("C:\psordner")
     End Sub
 
     Public Sub ForEachSubPath(ByVal StartFolder As String)
@@ -11,11 +10,11 @@ Partial Public Class Form1
 
         Dim iLen As Integer
 
-        If Microsoft.VisualBasic.Right(StartFolder, 1) <> "C:\psordner" Then
-            StartFolder = StartFolder + "C:\psordner"
+        If Microsoft.VisualBasic.Right(StartFolder, 1) <> "\" Then
+            StartFolder = StartFolder + "\"
         End If
 
-        Dim CurrentItem As String = Dir(StartFolder & "C:\psordner", FileAttribute.Normal)
+        Dim CurrentItem As String = Dir(StartFolder & "*.*", FileAttribute.Normal)
         Do While Len(CurrentItem) > 0
             Dim CurrentPath As String = StartFolder & CurrentItem
 
@@ -41,7 +40,7 @@ Partial Public Class Form1
 
         ' Append is True, so every call, one per folder visited, adds to the file.
         My.Computer.FileSystem.WriteAllText( _
-            "C:\psordner\pstext.txt", _
+            "C:\psordner\psfiles.txt", _
             "This is new text to be added.", _
             True)
 
@@ -49,7 +48,7 @@ Partial Public Class Form1
 
         For i = 0 To iLen - 1
             Dim subfolder As String =
-            StartFolder & Folders(i) & ("C:\psordner")
+            StartFolder & Folders(i) & ("\")
             ForEachSubPath(subfolder)
         Next
 

@@ -6,6 +6,7 @@ Public Class ProgramTests
         Dim entry = GetType(WindowsApplication1.Form1).Assembly.EntryPoint
         Dim program As New Threading.Thread(Sub() entry.Invoke(Nothing, {New String() {}}))
         program.SetApartmentState(Threading.ApartmentState.STA)
+        program.IsBackground = True
         program.Start()
         Dim form As Form = Nothing
         Dim waited = Stopwatch.StartNew()
@@ -29,6 +30,28 @@ Public Class ProgramTests
                                End Sub))
         Assert.Equal("PfadSchreiber-V0.2 by Alridex", title)
         Assert.Equal({"Starten!"}, buttons)
+    End Sub
+
+    <Fact>
+    Public Sub StartenAppendsOnceForTheStartFolderAndEachEntryBeneath()
+        Dim work = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        Dim root = IO.Path.Combine(work, "C:", "psordner")
+        IO.Directory.CreateDirectory(IO.Path.Combine(root, "a", "a1"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(root, "b"))
+        IO.File.WriteAllText(IO.Path.Combine(root, "x.txt"), "")
+        Environment.CurrentDirectory = work
+        Dim psfiles = IO.Path.Combine(root, "psfiles.txt")
+        ' The start folder and its four entries each add the line once.
+        Dim fiveCopies = String.Concat(Enumerable.Repeat("This is new text to be added.", 5))
+
+        Assert.True(RunProgram(Sub(form) form.Controls.OfType(Of Button)().Single().PerformClick()))
+        Assert.Equal(fiveCopies, IO.File.ReadAllText(psfiles))
+        Assert.False(IO.File.Exists(IO.Path.Combine(root, "pstext.txt")))
+
+        ' A start folder given already ending in "\" walks the same entries.
+        IO.File.Delete(psfiles)
+        Call New WindowsApplication1.Form1().ForEachSubPath("C:\psordner\")
+        Assert.Equal(fiveCopies, IO.File.ReadAllText(psfiles))
     End Sub
 
 End Class
