@@ -27,7 +27,8 @@ Partial Public Class Form1
         CurrentItem = Dir(StartFolder, FileAttribute.Directory)
         Do While Len(CurrentItem) > 0
             If (CurrentItem <> ".") And _
-               (CurrentItem <> "..") Then
+               (CurrentItem <> "..") And _
+               (IO.File.GetAttributes(StartFolder & CurrentItem) And IO.FileAttributes.Directory) = IO.FileAttributes.Directory Then
                 ' Add to the subfolder list.
                 iLen = iLen + 1
                 ' Preserve keeps earlier names; the upper bound iLen leaves one spare slot past

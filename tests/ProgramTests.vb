@@ -41,17 +41,17 @@ Public Class ProgramTests
         IO.File.WriteAllText(IO.Path.Combine(root, "x.txt"), "")
         Environment.CurrentDirectory = work
         Dim psfiles = IO.Path.Combine(root, "psfiles.txt")
-        ' The start folder and its four entries each add the line once.
-        Dim fiveCopies = String.Concat(Enumerable.Repeat("This is new text to be added.", 5))
+        ' The start folder and its three subfolders each add the line once; the file x.txt adds none.
+        Dim fourCopies = String.Concat(Enumerable.Repeat("This is new text to be added.", 4))
 
         Assert.True(RunProgram(Sub(form) form.Controls.OfType(Of Button)().Single().PerformClick()))
-        Assert.Equal(fiveCopies, IO.File.ReadAllText(psfiles))
+        Assert.Equal(fourCopies, IO.File.ReadAllText(psfiles))
         Assert.False(IO.File.Exists(IO.Path.Combine(root, "pstext.txt")))
 
         ' A start folder given already ending in "\" walks the same entries.
         IO.File.Delete(psfiles)
         Call New WindowsApplication1.Form1().ForEachSubPath("C:\psordner\")
-        Assert.Equal(fiveCopies, IO.File.ReadAllText(psfiles))
+        Assert.Equal(fourCopies, IO.File.ReadAllText(psfiles))
     End Sub
 
 End Class
