@@ -48,8 +48,7 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To iLen - 1
-            Dim subfolder As String =
-            StartFolder & Folders(i) & ("\")
+            Dim subfolder As String = StartFolder & Folders(i) & "\"
             ForEachSubPath(subfolder)
         Next
 
