@@ -33,7 +33,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub StartenAppendsOnceForTheStartFolderAndEachEntryBeneath()
+    Public Sub StartenAppendsOnceForTheStartFolderAndEachSubfolderBeneath()
         Dim work = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         Dim root = IO.Path.Combine(work, "C:", "psordner")
         IO.Directory.CreateDirectory(IO.Path.Combine(root, "a", "a1"))
